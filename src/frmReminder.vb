@@ -1,0 +1,104 @@
+Imports System.IO
+
+Public Class frmReminder
+    Dim TargetPath As String
+    Dim Content As String
+    Dim index As Integer
+    Dim TempParts() As String
+    Private Sub frmReminder_Load() Handles MyBase.Load
+        Try
+            ' The file holds CRLF-separated pairs: a date line, then its note. A failed read
+            ' leaves one line, which the check below skips.
+            TargetPath = IO.Path.Combine(Application.StartupPath, "db.text")
+            Content = My.Computer.FileSystem.ReadAllText(TargetPath)
+            TempParts = Split(Content, ChrW(13) & ChrW(10))
+        Catch
+            TempParts = New String() {"No notes found."}
+        End Try
+        Try
+            If TempParts.Length > 1 Then
+                For index = 0 To TempParts.Length - 1
+                    Try
+                        ' Note lines fail CDate and the empty Catch moves on. The first matching
+                        ' date wins.
+                        If CDate(TempParts(index)) = Today Then
+                            Me.TopMost = True
+                            txtText.Text = TempParts(index + 1)
+                            btnDelete.Enabled = True
+                            btnSnooze.Enabled = True
+                            Me.TopMost = False
+                            Exit Sub
+                        End If
+                    Catch
+                    End Try
+                Next
+            End If
+            ' The error shows only once the counter is above 0, and each miss raises it, so the
+            ' first miss closes silently.
+            If Integer.Parse(frmTempSettings.FirstAppearence.Text) > 0 Then MessageBox.Show("No notes found for today." & ControlChars.NewLine & "Application will exit", "No notes found !", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            frmTempSettings.FirstAppearence.Text = Integer.Parse(frmTempSettings.FirstAppearence.Text) + 1
+            Me.Dispose()
+            Exit Sub
+        Catch
+        End Try
+    End Sub
+
+    Private Sub btnDelete_Click() Handles btnDelete.Click
+        Content = My.Computer.FileSystem.ReadAllText(TargetPath)
+        TempParts = Split(Content, ChrW(13) & ChrW(10))
+        Content = ""
+        Dim Cont As Integer = -1
+
+        Try
+            ' Only even lines are read as dates, and the last match is kept. Lines [d1, n1, today,
+            ' n2] give Cont = 2.
+            For index = 0 To TempParts.Length - 1 Step 2
+                If CDate(TempParts(index)) = Today Then
+                    Cont = index
+                End If
+            Next
+            If Not Cont = -1 Then
+                For index = 0 To TempParts.Length - 1
+                    If Not (index = Cont) And Not (index = Cont + 1) Then
+                        If Content = "" Then
+                            Content = TempParts(index)
+                        Else
+                            Content = Content & ChrW(13) & ChrW(10) & TempParts(index)
+                        End If
+                    End If
+                Next
+                ' Deleting first makes AppendText start a new file, so the kept pairs replace the
+                ' old contents.
+                My.Computer.FileSystem.DeleteFile(TargetPath)
+                Dim tw As StreamWriter = File.AppendText(TargetPath)
+                tw.Write(Content)
+                tw.Close()
+                txtText.Text = ""
+                btnDelete.Enabled = False
+                btnSnooze.Enabled = False
+                Me.Hide()
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub btnSnooze_Click() Handles btnSnooze.Click
+        Dim Temp As Integer = InputBox("How long do you want to hide this note ?" & ControlChars.NewLine & "Minimum delay 5 minutes. Maximum 360 minutes.", "Hide Note", "5")
+
+        If Temp < 1 Then Temp = 1
+        If Temp > 60 Then Temp = 60
+
+        ' Minutes to milliseconds: 15 gives 900000.
+        tmrTimer.Interval = Temp * 60 * 1000
+        tmrTimer.Enabled = True
+        Me.Hide()
+    End Sub
+
+    Private Sub tmrTimer_Tick() Handles tmrTimer.Tick
+        Me.Opacity = 1
+        tmrTimer.Enabled = False
+        Me.ShowInTaskbar = True
+        btnSnooze.Enabled = True
+        Me.Show()
+    End Sub
+End Class

@@ -1,0 +1,49 @@
+Imports System.IO
+
+Public Class frmRemindersList
+    Private TargetPath As String
+
+    Private Sub frmRemindersList_Load() Handles MyBase.Load
+        TargetPath = Path.Combine(Application.StartupPath, "db.text")
+        Dim fileReader As String
+        fileReader = My.Computer.FileSystem.ReadAllText(TargetPath)
+
+        Dim dbStream As String()
+        dbStream = Split(fileReader, vbCrLf)
+
+        Dim strArrayList As New List(Of String)
+
+        Try
+            For i As Integer = 0 To dbStream.Length - 1
+                Try
+                    ' Blank lines are dropped so dates and texts stay paired.
+                    If Not dbStream(i) = vbNewLine And Not dbStream(i).Trim = "" And Not dbStream(i) = vbCr And Not dbStream(i) = vbLf And Not dbStream(i) = vbCrLf Then
+                        strArrayList.Add(dbStream(i))
+                    End If
+                Catch ex As Exception
+                End Try
+            Next
+
+            ' Lines alternate: a date, then its text; both lists share one index.
+            For i As Integer = 0 To strArrayList.Count - 1 Step 2
+                cboList.Items.Add(FormatDateTime(CDate(strArrayList(i)), DateFormat.LongDate))
+                cboTexts.Items.Add(strArrayList(i + 1))
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub cboList_SelectedIndexChanged() Handles cboList.SelectedIndexChanged
+        On Error Resume Next
+        ' cboTexts holds the text at the same index as its date.
+        txtText.Text = cboTexts.Items(cboList.SelectedIndex)
+        ' Negative means the date is ahead: three days ahead gives -3, shown as "3 Days to go."
+        If DateDiff(DateInterval.Day, CDate(cboList.Text), Today) < 0 Then
+            lblDays.Text = CStr(DateDiff(DateInterval.Day, CDate(cboList.Text), Today) * -1) & " Days to go."
+        ElseIf DateDiff(DateInterval.Day, CDate(cboList.Text), Today) = 0 Then
+            lblDays.Text = "It's on today !"
+        Else
+            lblDays.Text = CStr(DateDiff(DateInterval.Day, CDate(cboList.Text), Today)) & " Days Past."
+        End If
+    End Sub
+End Class
