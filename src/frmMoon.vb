@@ -10,7 +10,7 @@ Public Class frmMoon
         End With
         Dim MoonPic As String = MoonPhase(Today)
         Try
-            myImg.Load(Path.Combine(Application.StartupPath, MoonPic & ".gif"))
+            myImg.Load(Path.Combine(Application.StartupPath, MoonPic.Replace("\", Path.DirectorySeparatorChar) & ".gif"))
         Catch ex As Exception
             MessageBox.Show("Error Occured -> " & vbCrLf & ex.Message, "Application will exit !", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' Closes the form when the image file cannot be loaded.
