@@ -11,29 +11,48 @@ Public Class SortableListView
 
     Public Property SortStyle As SortStyles
 
-    Private Class ColumnComparer
-        Implements IComparer
-
-        Public Column As Integer
-        Public Order As SortOrder
-
-        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
-            Dim Result As Integer = String.Compare(x.SubItems(Column).Text, y.SubItems(Column).Text)
-            If Order = SortOrder.Descending Then Result = -Result
-            Return Result
-        End Function
-    End Class
+    Private SortColumn As Integer = -1
+    Private Descending As Boolean
+    Private ResortPending As Boolean
 
     Protected Overrides Sub OnColumnClick(ByVal e As ColumnClickEventArgs)
         If SortStyle = SortStyles.SortSelectedColumn Then
-            Dim Sorter As ColumnComparer = TryCast(ListViewItemSorter, ColumnComparer)
-            If Sorter IsNot Nothing AndAlso Sorter.Column = e.Column AndAlso Sorter.Order = SortOrder.Ascending Then
-                Sorting = SortOrder.Descending
-            Else
-                Sorting = SortOrder.Ascending
-            End If
-            ListViewItemSorter = New ColumnComparer With {.Column = e.Column, .Order = Sorting}
+            Descending = e.Column = SortColumn AndAlso Not Descending
+            SortColumn = e.Column
+            ' Setting a new sorter sorts the rows.
+            ListViewItemSorter = New ColumnComparer(Me)
         End If
         MyBase.OnColumnClick(e)
     End Sub
+
+    Private Function CompareRows(ByVal x As ListViewItem, ByVal y As ListViewItem) As Integer
+        If x.SubItems.Count <= SortColumn OrElse y.SubItems.Count <= SortColumn Then
+            ' A row added with its text alone gets its other columns next: sort again once the
+            ' code adding it is done.
+            If Not ResortPending Then
+                ResortPending = True
+                BeginInvoke(New MethodInvoker(Sub()
+                                                  ResortPending = False
+                                                  Sort()
+                                              End Sub))
+            End If
+            Return 0
+        End If
+        Dim Result As Integer = String.Compare(x.SubItems(SortColumn).Text, y.SubItems(SortColumn).Text)
+        Return If(Descending, -Result, Result)
+    End Function
+
+    Private Class ColumnComparer
+        Implements IComparer
+
+        Private ReadOnly Owner As SortableListView
+
+        Public Sub New(ByVal Owner As SortableListView)
+            Me.Owner = Owner
+        End Sub
+
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+            Return Owner.CompareRows(x, y)
+        End Function
+    End Class
 End Class
