@@ -122,7 +122,12 @@ Public Class frmWinBoost
         Dim processlist() As Process = Process.GetProcesses()
         Dim p As Process
         For Each p In processlist
-            lbProcess.Items.Add(p.ProcessName.ToString)
+            ' A process that ends while the list is read, such as one just killed, has no name left
+            ' to read under Mono, and is left out.
+            Try
+                lbProcess.Items.Add(p.ProcessName.ToString)
+            Catch
+            End Try
         Next
 
 

@@ -101,6 +101,7 @@ Public Class WinBoostTests
         Dim Program As String = Path.Combine(Path.GetTempPath(), Name)
         File.Copy("/bin/sleep", Program, True)
         Dim Victim As Process = Process.Start(Program, "60")
+        Threading.SpinWait.SpinUntil(Function() Victim.ProcessName = Name, 5000)
         Using Booster = OpenWinBoost({"Spooler", "Print Spooler", "Running"})
             Dim Processes As ListBox = Part(Booster, "lbProcess"), Message As TextBox = Part(Booster, "txtError")
             CType(Part(Booster, "tabContainer"), TabControl).SelectedIndex = 1
