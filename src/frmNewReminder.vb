@@ -75,7 +75,7 @@ Public Class frmNewReminder
             ' Step 2 visits only date lines; lines CDate cannot parse are skipped.
             For index = 0 To Txts.Count - 1 Step 2
                 Try
-                    If CDate(Txts(index)) = dtpDate.Value Then
+                    If CDate(Txts(index)) = dtpDate.Value.Date Then
                         FoundIndex = index
                         Exit For
                     End If
@@ -142,11 +142,12 @@ Public Class frmNewReminder
         Txts = Load_Texts()
         For index As Int16 = 0 To Txts.Count - 1 Step 2
             Try
-                If CDate(Txts(index)) = dtpDate.Value Then
+                If CDate(Txts(index)) = dtpDate.Value.Date Then
                     txtText.Text = Txts(index + 1)
                     btnDelete.Enabled = True
                     btnUpdate.Enabled = True
                     btnSave.Enabled = False
+                    Exit For
                 Else
                     btnSave.Enabled = True
                     btnDelete.Enabled = False

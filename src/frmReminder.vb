@@ -85,8 +85,8 @@ Public Class frmReminder
     Private Sub btnSnooze_Click() Handles btnSnooze.Click
         Dim Temp As Integer = InputBox("How long do you want to hide this note ?" & ControlChars.NewLine & "Minimum delay 5 minutes. Maximum 360 minutes.", "Hide Note", "5")
 
-        If Temp < 1 Then Temp = 1
-        If Temp > 60 Then Temp = 60
+        If Temp < 5 Then Temp = 5
+        If Temp > 360 Then Temp = 360
 
         ' Minutes to milliseconds: 15 gives 900000.
         tmrTimer.Interval = Temp * 60 * 1000

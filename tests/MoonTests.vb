@@ -13,9 +13,7 @@ Public Class MoonTests
 
     <Fact>
     Public Sub LoadingShowsTodaysImage()
-        LayData()
-        Using Moon As New frmMoon
-            Moon.Show()
+        Using Moon = ShowForm(Of frmMoon)()
             Assert.False(Moon.IsDisposed)
             Assert.NotNull(CType(Part(Moon, "myImg"), PictureBox).Image)
         End Using

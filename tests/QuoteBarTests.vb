@@ -1,16 +1,8 @@
 Public Class QuoteBarTests
 
-    Private Function ShowBar() As frmQuote
-        LayData()
-        Dim Bar As New frmQuote
-        Bar.Show()
-        Application.DoEvents()
-        Return Bar
-    End Function
-
     <Fact>
     Public Sub ShowsALineOfQuotesInProperCaseAndAClickChangesIt()
-        Using Bar = ShowBar()
+        Using Bar = ShowForm(Of frmQuote)()
             Dim Quotes = File.ReadAllLines(DataPath("Quotes.txt")).Select(Function(q) StrConv(q, VbStrConv.ProperCase))
             Dim Label As Label = Part(Bar, "lblQuote")
             Dim First As String = Label.Text
@@ -26,7 +18,7 @@ Public Class QuoteBarTests
 
     <Fact>
     Public Sub FreezeStopsTheTimerAndASecondClickRestartsIt()
-        Using Bar = ShowBar()
+        Using Bar = ShowForm(Of frmQuote)()
             Dim Timer As Timer = Part(Bar, "tmrChange")
             Dim Freeze As ToolStripMenuItem = Part(Bar, "cmsFreze")
             Assert.True(Timer.Enabled)
@@ -41,7 +33,7 @@ Public Class QuoteBarTests
 
     <Fact>
     Public Sub ToggleToTopFlipsTopMostAndCopyPutsTheQuoteOnTheClipboard()
-        Using Bar = ShowBar()
+        Using Bar = ShowForm(Of frmQuote)()
             Dim WasOnTop As Boolean = Bar.TopMost
             CType(Part(Bar, "OnTop"), ToolStripMenuItem).PerformClick()
             Assert.Equal(Not WasOnTop, Bar.TopMost)
