@@ -23,6 +23,7 @@ Public Class frmNewReminder
         If Trim(strTextContents) <> "" Then
             ' Editing removes the date's old entry and appends the new one at the end of the file.
             btnDelete_Click()
+            Txts = Load_Texts()
             If Txts.Count = 0 Then
                 ' Line breaks in the note become spaces so every entry stays exactly two lines.
                 Content = dtpDate.Value.Date & vbCrLf + strTextContents.ToString().Replace(vbCrLf, Space(1)).Trim

@@ -28,6 +28,21 @@ Public Class NewReminderTests
     End Sub
 
     <Fact>
+    Public Sub EditOfTheOnlyNoteLeavesNoBlankFirstLineSoTodaysNoteCanDeleteIt()
+        Using Editor = ShowForm(Of frmNewReminder)(Today.ToShortDateString(), "Feed the cat")
+            CType(Part(Editor, "txtText"), TextBox).Text = "Feed the dog"
+            CType(Part(Editor, "btnUpdate"), Button).PerformClick()
+            Assert.Equal({Today.ToShortDateString(), "Feed the dog"}, File.ReadAllLines(DataPath("db.text")))
+        End Using
+        Using Note As New frmReminder
+            Note.Show()
+            CType(Part(Note, "btnDelete"), Button).PerformClick()
+            Assert.False(Note.Visible)
+            Assert.Equal("", File.ReadAllText(DataPath("db.text")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SaveWritesTheDatePickedOnTheCalendarWithItsTextOnOneLine()
         Using Editor = OpenEditor()
             Dim Text As TextBox = Part(Editor, "txtText"), Save As Button = Part(Editor, "btnSave")
