@@ -50,12 +50,16 @@ Public Class frmReminder
         Dim Cont As Integer = -1
 
         Try
-            ' Only even lines are read as dates, and the last match is kept. Lines [d1, n1, today,
-            ' n2] give Cont = 2.
-            For index = 0 To TempParts.Length - 1 Step 2
-                If CDate(TempParts(index)) = Today Then
-                    Cont = index
-                End If
+            ' Every line is tried as a date, as Load does, and the first match is kept, so the note
+            ' shown is the one deleted. Lines [d1, n1, today, n2] give Cont = 2.
+            For index = 0 To TempParts.Length - 1
+                Try
+                    If CDate(TempParts(index)) = Today Then
+                        Cont = index
+                        Exit For
+                    End If
+                Catch
+                End Try
             Next
             If Not Cont = -1 Then
                 For index = 0 To TempParts.Length - 1
@@ -83,7 +87,9 @@ Public Class frmReminder
     End Sub
 
     Private Sub btnSnooze_Click() Handles btnSnooze.Click
-        Dim Temp As Integer = InputBox("How long do you want to hide this note ?" & ControlChars.NewLine & "Minimum delay 5 minutes. Maximum 360 minutes.", "Hide Note", "5")
+        Dim Temp As Integer
+        ' Cancel gives "", which, like any answer that is not a whole number, leaves the note shown.
+        If Not Integer.TryParse(InputBox("How long do you want to hide this note ?" & ControlChars.NewLine & "Minimum delay 5 minutes. Maximum 360 minutes.", "Hide Note", "5"), Temp) Then Exit Sub
 
         If Temp < 5 Then Temp = 5
         If Temp > 360 Then Temp = 360

@@ -17,6 +17,18 @@ Public Class TodaysNoteTests
     End Sub
 
     <Fact>
+    Public Sub DeleteRemovesTheNoteShownWhenTodayHasTwoOrTheFileStartsWithABlankLine()
+        For Each Lines In {({Today.ToShortDateString(), "First", Today.ToShortDateString(), "Second"}), ({"", Today.ToShortDateString(), "First"})}
+            Using Note = ShowForm(Of frmReminder)(Lines)
+                Assert.Equal("First", CType(Part(Note, "txtText"), TextBox).Text)
+                CType(Part(Note, "btnDelete"), Button).PerformClick()
+                Assert.False(Note.Visible)
+                Assert.Equal(Lines.Where(Function(l) l <> "").Skip(2), File.ReadAllLines(DataPath("db.text")))
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub SnoozeHidesForTheMinutesTypedWithinFiveAndThreeHundredSixtyAndTheTimerBringsItBack()
         Using Note = OpenNote()
             Dim Timer As Timer = Part(Note, "tmrTimer")
@@ -32,6 +44,10 @@ Public Class TodaysNoteTests
                 Assert.True(Note.Visible)
                 Assert.False(Timer.Enabled)
             Next
+            WhenDialogOpens(Sub(Dialog) Dialog.CancelButton.PerformClick())
+            CType(Part(Note, "btnSnooze"), Button).PerformClick()
+            Assert.True(Note.Visible)
+            Assert.False(Timer.Enabled)
         End Using
     End Sub
 
