@@ -2,9 +2,7 @@ Public Class frmQuote
     Dim Whimsy As New Random
     Dim Quotes() As String
     Private Sub Load_Quotes()
-        ' If the file can't be read, Quotes stays Nothing, and the Length call in Load then throws
-        ' into the exit path.
-        On Error Resume Next
+        ' If the file can't be read, the error reaches Load's exit path, which shows it.
         Quotes = System.IO.File.ReadAllLines(Application.StartupPath & "\Quotes.txt")
     End Sub
 
@@ -37,10 +35,12 @@ Public Class frmQuote
     End Sub
 
     Private Sub lblQuote_Click() Handles lblQuote.Click
-        ' Restarting the timer gives a clicked quote a full ten seconds on screen.
+        ' Restarting the timer gives a clicked quote a full ten seconds on screen; a frozen bar
+        ' stays frozen.
+        Dim Running As Boolean = tmrChange.Enabled
         tmrChange.Stop()
         Call tmrChange_Tick()
-        tmrChange.Start()
+        tmrChange.Enabled = Running
     End Sub
 
     Private Sub Quit_Click() Handles Quit.Click
@@ -84,6 +84,7 @@ Public Class frmQuote
     End Sub
 
     Private Sub Copy_Click() Handles cmsCopy.Click
-        Clipboard.SetText(lblQuote.Text)
+        ' A blank quote leaves the clipboard as it was, since it can't hold empty text.
+        If lblQuote.Text <> "" Then Clipboard.SetText(lblQuote.Text)
     End Sub
 End Class

@@ -40,5 +40,10 @@ Public Class QuoteBarTests
             CType(Part(Bar, "cmsCopy"), ToolStripMenuItem).PerformClick()
             Assert.Equal(CType(Part(Bar, "lblQuote"), Label).Text, Clipboard.GetText())
         End Using
+        File.WriteAllText(DataPath("Quotes.txt"), vbCrLf)
+        Using Bar As New frmQuote
+            Bar.Show()
+            CType(Part(Bar, "cmsCopy"), ToolStripMenuItem).PerformClick()
+        End Using
     End Sub
 End Class
