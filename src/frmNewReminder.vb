@@ -116,10 +116,10 @@ Public Class frmNewReminder
         Dim Txts As New List(Of String)
         ' Side effect: clears the text box, so callers must read txtText first.
         txtText.Text = ""
-        ' Expects the file to exist already; blank lines are dropped so dates and texts alternate.
-        Content = My.Computer.FileSystem.ReadAllText(TargetPath)
-        Dim arr() As String = Split(Content, vbCrLf)
+        ' A missing file gives no notes; blank lines are dropped so dates and texts alternate.
         Try
+            Content = My.Computer.FileSystem.ReadAllText(TargetPath)
+            Dim arr() As String = Split(Content, vbCrLf)
             For index = 0 To arr.Length - 1
                 Try
                     If (arr(index) <> vbCrLf) And (arr(index).Trim() <> "") And (arr(index) <> vbCr) And _

@@ -5,15 +5,16 @@ Public Class frmRemindersList
 
     Private Sub frmRemindersList_Load() Handles MyBase.Load
         TargetPath = Path.Combine(Application.StartupPath, "db.text")
-        Dim fileReader As String
-        fileReader = My.Computer.FileSystem.ReadAllText(TargetPath)
-
-        Dim dbStream As String()
-        dbStream = Split(fileReader, vbCrLf)
-
-        Dim strArrayList As New List(Of String)
-
+        ' A missing file leaves the list empty.
         Try
+            Dim fileReader As String
+            fileReader = My.Computer.FileSystem.ReadAllText(TargetPath)
+
+            Dim dbStream As String()
+            dbStream = Split(fileReader, vbCrLf)
+
+            Dim strArrayList As New List(Of String)
+
             For i As Integer = 0 To dbStream.Length - 1
                 Try
                     ' Blank lines are dropped so dates and texts stay paired.
@@ -25,9 +26,13 @@ Public Class frmRemindersList
             Next
 
             ' Lines alternate: a date, then its text; both lists share one index.
+            ' A pair whose date can't be read is skipped, and the rest are still listed.
             For i As Integer = 0 To strArrayList.Count - 1 Step 2
-                cboList.Items.Add(FormatDateTime(CDate(strArrayList(i)), DateFormat.LongDate))
-                cboTexts.Items.Add(strArrayList(i + 1))
+                Try
+                    cboList.Items.Add(FormatDateTime(CDate(strArrayList(i)), DateFormat.LongDate))
+                    cboTexts.Items.Add(strArrayList(i + 1))
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
         End Try

@@ -56,5 +56,12 @@ Public Class NewReminderTests
             Assert.False(Save.Enabled)
             Assert.True(CType(Part(Editor, "btnDelete"), Button).Enabled)
         End Using
+        File.Delete(DataPath("db.text"))
+        Using Editor As New frmNewReminder
+            Editor.Show()
+            CType(Part(Editor, "txtText"), TextBox).Text = "First note"
+            CType(Part(Editor, "btnSave"), Button).PerformClick()
+            Assert.Equal({Today.ToShortDateString(), "First note"}, File.ReadAllLines(DataPath("db.text")))
+        End Using
     End Sub
 End Class

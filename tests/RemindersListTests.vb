@@ -12,5 +12,15 @@ Public Class RemindersListTests
             Next
             Assert.Equal({"Soon: 3 Days to go.", "Now: It's on today !", "Gone: 2 Days Past."}, Shown)
         End Using
+        File.Delete(DataPath("db.text"))
+        Dim Thrown As Exception = Nothing
+        Dim Catcher As Threading.ThreadExceptionEventHandler = Sub(Sender, Args) Thrown = Args.Exception
+        AddHandler Application.ThreadException, Catcher
+        Using List As New frmRemindersList
+            List.Show()
+            Assert.Empty(CType(Part(List, "cboList"), ComboBox).Items)
+        End Using
+        RemoveHandler Application.ThreadException, Catcher
+        Assert.Null(Thrown)
     End Sub
 End Class
