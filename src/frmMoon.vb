@@ -14,7 +14,7 @@ Public Class frmMoon
         Catch ex As Exception
             MessageBox.Show("Error Occured -> " & vbCrLf & ex.Message, "Application will exit !", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' Closes the form when the image file cannot be loaded.
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
 

@@ -106,11 +106,12 @@ Public Class frmWinBoost
             txtError.Text = ""
             p = Process.GetProcesses
             For i = 0 To p.GetUpperBound(0)
-                ' ProcessName has no ".exe", and every matching instance is ended.
+                ' ProcessName has no ".exe", and every matching instance is ended. With none, the
+                ' message stays empty.
                 If p(i).ProcessName = strProcessToKill Then
                     p(i).Kill()
+                    txtError.Text = strProcessToKill & " Killed."
                 End If
-                txtError.Text = strProcessToKill & " Killed."
             Next
         Catch ex As Exception
             txtError.Text = ex.Message
