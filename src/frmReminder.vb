@@ -37,7 +37,7 @@ Public Class frmReminder
             ' first miss closes silently.
             If Integer.Parse(frmTempSettings.FirstAppearence.Text) > 0 Then MessageBox.Show("No notes found for today." & ControlChars.NewLine & "Application will exit", "No notes found !", MessageBoxButtons.OK, MessageBoxIcon.Error)
             frmTempSettings.FirstAppearence.Text = Integer.Parse(frmTempSettings.FirstAppearence.Text) + 1
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         Catch
         End Try
