@@ -1,5 +1,5 @@
 Public Class frmQuote
-    Dim Whimsy As New Random
+    Dim Randomizer As New Random
     Dim Quotes() As String
     Private Sub Load_Quotes()
         ' If the file can't be read, the error reaches Load's exit path, which shows it.
@@ -21,7 +21,7 @@ Public Class frmQuote
 
             ' Next(n) gives 0 to n-1, so three lines pick index 0, 1 or 2. An empty file throws
             ' here and the form exits.
-            Temp = Whimsy.Next(Quotes.Length)
+            Temp = Randomizer.Next(Quotes.Length)
             lblQuote.Text = StrConv(Quotes(Temp), vbProperCase)
         Catch ex As Exception
             MessageBox.Show("Error Occured -> " & ControlChars.NewLine & ex.Message, "Application will exit !", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -51,7 +51,7 @@ Public Class frmQuote
     Private Sub tmrChange_Tick() Handles tmrChange.Tick
         Dim Temp As Integer
 
-        Temp = Whimsy.Next(Quotes.Length)
+        Temp = Randomizer.Next(Quotes.Length)
         lblQuote.Text = StrConv(Quotes(Temp), vbProperCase)
     End Sub
 
