@@ -11,7 +11,7 @@ Public Class frmReminder
             ' leaves one line, which the check below skips.
             TargetPath = IO.Path.Combine(Application.StartupPath, "db.text")
             Content = My.Computer.FileSystem.ReadAllText(TargetPath)
-            TempParts = Split(Content, ChrW(13) & ChrW(10))
+            TempParts = Split(Content, vbCrLf)
         Catch
             TempParts = New String() {"No notes found."}
         End Try
@@ -45,29 +45,29 @@ Public Class frmReminder
 
     Private Sub btnDelete_Click() Handles btnDelete.Click
         Content = My.Computer.FileSystem.ReadAllText(TargetPath)
-        TempParts = Split(Content, ChrW(13) & ChrW(10))
+        TempParts = Split(Content, vbCrLf)
         Content = ""
-        Dim Cont As Integer = -1
+        Dim FoundIndex As Integer = -1
 
         Try
             ' Every line is tried as a date, as Load does, and the first match is kept, so the note
-            ' shown is the one deleted. Lines [d1, n1, today, n2] give Cont = 2.
+            ' shown is the one deleted. Lines [d1, n1, today, n2] give FoundIndex = 2.
             For index = 0 To TempParts.Length - 1
                 Try
                     If CDate(TempParts(index)) = Today Then
-                        Cont = index
+                        FoundIndex = index
                         Exit For
                     End If
                 Catch
                 End Try
             Next
-            If Not Cont = -1 Then
+            If Not FoundIndex = -1 Then
                 For index = 0 To TempParts.Length - 1
-                    If Not (index = Cont) And Not (index = Cont + 1) Then
+                    If Not (index = FoundIndex) And Not (index = FoundIndex + 1) Then
                         If Content = "" Then
                             Content = TempParts(index)
                         Else
-                            Content = Content & ChrW(13) & ChrW(10) & TempParts(index)
+                            Content = Content & vbCrLf & TempParts(index)
                         End If
                     End If
                 Next
