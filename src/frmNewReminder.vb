@@ -18,19 +18,18 @@ Public Class frmNewReminder
         ' Captured first because Load_Texts and the delete both clear txtText; it is restored
         ' after writing.
         Dim strTextContents As String = txtText.Text
-        Dim Txts As New List(Of String)
-        Txts = Load_Texts()
+        Dim Txts As List(Of String) = Load_Texts()
         If Trim(strTextContents) <> "" Then
             ' Editing removes the date's old entry and appends the new one at the end of the file.
             btnDelete_Click()
             Txts = Load_Texts()
             If Txts.Count = 0 Then
                 ' Line breaks in the note become spaces so every entry stays exactly two lines.
-                Content = dtpDate.Value.Date & vbCrLf + strTextContents.ToString().Replace(vbCrLf, Space(1)).Trim
+                Content = dtpDate.Value.Date & vbCrLf + strTextContents.Replace(vbCrLf, Space(1)).Trim
             Else
                 ' With entries present, the separator goes before the new entry rather than after
                 ' it.
-                Content = vbCrLf & dtpDate.Value.Date & vbCrLf + strTextContents.ToString().Replace(vbCrLf, Space(1)).Trim
+                Content = vbCrLf & dtpDate.Value.Date & vbCrLf + strTextContents.Replace(vbCrLf, Space(1)).Trim
             End If
             Dim MyFile As StreamWriter = File.AppendText(TargetPath)
             MyFile.Write(Content)
@@ -43,14 +42,13 @@ Public Class frmNewReminder
 
     Private Sub btnSave_Click() Handles btnSave.Click
         Dim strTextContents As String = txtText.Text
-        Dim Txts As New List(Of String)
-        Txts = Load_Texts()
+        Dim Txts As List(Of String) = Load_Texts()
 
         If Trim(strTextContents) <> "" Then
             If Txts.Count = 0 Then
-                Content = dtpDate.Value.Date & vbCrLf + strTextContents.ToString().Replace(vbCrLf, Space(1)).Trim
+                Content = dtpDate.Value.Date & vbCrLf + strTextContents.Replace(vbCrLf, Space(1)).Trim
             Else
-                Content = vbCrLf & dtpDate.Value.Date & vbCrLf + strTextContents.ToString().Replace(vbCrLf, Space(1)).Trim
+                Content = vbCrLf & dtpDate.Value.Date & vbCrLf + strTextContents.Replace(vbCrLf, Space(1)).Trim
             End If
 
             Dim MyFile As StreamWriter = File.AppendText(TargetPath)
@@ -67,7 +65,7 @@ Public Class frmNewReminder
     End Sub
 
     Private Sub btnDelete_Click() Handles btnDelete.Click
-        Dim Txts As New List(Of String)
+        Dim Txts As List(Of String)
         Dim FoundIndex As Integer = -1
         Dim OutPut As String
         Txts = Load_Texts()
@@ -139,8 +137,7 @@ Public Class frmNewReminder
     End Function
 
     Private Sub Show_Text()
-        Dim Txts As New List(Of String)
-        Txts = Load_Texts()
+        Dim Txts As List(Of String) = Load_Texts()
         For index As Int16 = 0 To Txts.Count - 1 Step 2
             Try
                 If CDate(Txts(index)) = dtpDate.Value.Date Then
@@ -163,10 +160,10 @@ Public Class frmNewReminder
 
     Private Sub Calendar_DateChanged() Handles MyCalendar.DateChanged
         ' Setting dtpDate raises its ValueChanged, which loads the note for that date.
-        dtpDate.Value = FormatDateTime(MyCalendar.SelectionRange.Start)
+        dtpDate.Value = MyCalendar.SelectionRange.Start
     End Sub
 
-    Private Sub DateTimePicker1_ValueChanged() Handles dtpDate.ValueChanged
+    Private Sub dtpDate_ValueChanged() Handles dtpDate.ValueChanged
         MyCalendar.SetDate(dtpDate.Value)
         Call Show_Text()
     End Sub
