@@ -7,19 +7,19 @@ Public Class frmRemindersList
         TargetPath = Path.Combine(Application.StartupPath, "db.text")
         ' A missing file leaves the list empty.
         Try
-            Dim fileReader As String
-            fileReader = My.Computer.FileSystem.ReadAllText(TargetPath)
+            Dim fileText As String
+            fileText = My.Computer.FileSystem.ReadAllText(TargetPath)
 
-            Dim dbStream As String()
-            dbStream = Split(fileReader, vbCrLf)
+            Dim dbLines As String()
+            dbLines = Split(fileText, vbCrLf)
 
-            Dim strArrayList As New List(Of String)
+            Dim strLines As New List(Of String)
 
-            For i As Integer = 0 To dbStream.Length - 1
+            For i As Integer = 0 To dbLines.Length - 1
                 Try
                     ' Blank lines are dropped so dates and texts stay paired.
-                    If Not dbStream(i) = vbNewLine And Not dbStream(i).Trim = "" And Not dbStream(i) = vbCr And Not dbStream(i) = vbLf And Not dbStream(i) = vbCrLf Then
-                        strArrayList.Add(dbStream(i))
+                    If Not dbLines(i) = vbNewLine And Not dbLines(i).Trim = "" And Not dbLines(i) = vbCr And Not dbLines(i) = vbLf And Not dbLines(i) = vbCrLf Then
+                        strLines.Add(dbLines(i))
                     End If
                 Catch ex As Exception
                 End Try
@@ -27,10 +27,10 @@ Public Class frmRemindersList
 
             ' Lines alternate: a date, then its text; both lists share one index.
             ' A pair whose date can't be read is skipped, and the rest are still listed.
-            For i As Integer = 0 To strArrayList.Count - 1 Step 2
+            For i As Integer = 0 To strLines.Count - 1 Step 2
                 Try
-                    cboList.Items.Add(FormatDateTime(CDate(strArrayList(i)), DateFormat.LongDate))
-                    cboTexts.Items.Add(strArrayList(i + 1))
+                    cboList.Items.Add(FormatDateTime(CDate(strLines(i)), DateFormat.LongDate))
+                    cboTexts.Items.Add(strLines(i + 1))
                 Catch ex As Exception
                 End Try
             Next
@@ -44,11 +44,11 @@ Public Class frmRemindersList
         txtText.Text = cboTexts.Items(cboList.SelectedIndex)
         ' Negative means the date is ahead: three days ahead gives -3, shown as "3 Days to go."
         If DateDiff(DateInterval.Day, CDate(cboList.Text), Today) < 0 Then
-            lblDays.Text = CStr(DateDiff(DateInterval.Day, CDate(cboList.Text), Today) * -1) & " Days to go."
+            lblDays.Text = DateDiff(DateInterval.Day, CDate(cboList.Text), Today) * -1 & " Days to go."
         ElseIf DateDiff(DateInterval.Day, CDate(cboList.Text), Today) = 0 Then
             lblDays.Text = "It's on today !"
         Else
-            lblDays.Text = CStr(DateDiff(DateInterval.Day, CDate(cboList.Text), Today)) & " Days Past."
+            lblDays.Text = DateDiff(DateInterval.Day, CDate(cboList.Text), Today) & " Days Past."
         End If
     End Sub
 End Class
