@@ -1,6 +1,5 @@
 Imports System
 Imports System.ServiceProcess
-Imports Microsoft
 Imports WallpaperChanger.modFun
 
 Public Class frmWinBoost
@@ -22,9 +21,9 @@ Public Class frmWinBoost
         ' Any error moves on to the next statement, so the button states are always swapped.
         On Error Resume Next
         txtError.Text = "Starting services ..."
-        Dim cServices As String
-        For Each cServices In lbServices.Items
-            StartService(cServices)
+        Dim cService As String
+        For Each cService In lbServices.Items
+            StartService(cService)
         Next
         btnStop.Enabled = True
         btnStart.Enabled = False
@@ -32,10 +31,10 @@ Public Class frmWinBoost
 
     Friend Sub btnStop_Click() Handles btnStop.Click
         txtError.Text = "Stopping services ..."
-        Dim cServices As String
-        For Each cServices In lbServices.Items
+        Dim cService As String
+        For Each cService In lbServices.Items
             Try
-                StopService(cServices)
+                StopService(cService)
             Catch ex As Exception
                 txtError.Text = ex.Message
             End Try
@@ -126,7 +125,7 @@ Public Class frmWinBoost
             ' A process that ends while the list is read, such as one just killed, has no name left
             ' to read under Mono, and is left out.
             Try
-                lbProcess.Items.Add(p.ProcessName.ToString)
+                lbProcess.Items.Add(p.ProcessName)
             Catch
             End Try
         Next
@@ -156,8 +155,8 @@ Public Class frmWinBoost
         lvServices.Items.Clear()
 
         Dim ctlServices() As ServiceController
+        Dim intRunningServices As Integer
         Dim intAllServices As Integer
-        Dim intIncrement As Integer
         Try
             ctlServices = ServiceController.GetServices
 
@@ -169,10 +168,10 @@ Public Class frmWinBoost
                 AddItem(lvServices, ctlService.DisplayName, ctlService.ServiceName, ctlService.Status.ToString)
 
                 If ctlService.Status.ToString = "Running" Then
-                    intAllServices = intAllServices + 1
+                    intRunningServices = intRunningServices + 1
                 End If
 
-                intIncrement = intIncrement + 1
+                intAllServices = intAllServices + 1
 
             Next
 
@@ -185,7 +184,7 @@ Public Class frmWinBoost
 
         ' For example, 80 running out of 200 listed gives "Running Services 80 of 200". If
         ' GetServices fails, the counts cover only the services read before the error.
-        lblCounter.Text = "Running Services " & intAllServices & " of " & intIncrement
+        lblCounter.Text = "Running Services " & intRunningServices & " of " & intAllServices
     End Sub
 
     ''' <summary>
@@ -211,18 +210,18 @@ Public Class frmWinBoost
     End Sub
 
     Private Sub btnStart2_Click() Handles btnStart2.Click
-        Dim lngIndex As Integer
+        Dim intIndex As Integer
 
         ' SelectedIndices point into the current rows, so List_Services, which clears them, must
         ' run only after this loop.
-        For Each lngIndex In lvServices.SelectedIndices
+        For Each intIndex In lvServices.SelectedIndices
 
             ' Column 2 holds the status text and column 1 the service name, in the order AddItem
             ' adds them. Any state other than "Stopped", such as Paused or StartPending, gets the
             ' RUNNING message.
-            If lvServices.Items.Item(lngIndex).SubItems(2).Text = "Stopped" Then
+            If lvServices.Items.Item(intIndex).SubItems(2).Text = "Stopped" Then
 
-                StartService(lvServices.Items.Item(lngIndex).SubItems(1).Text)
+                StartService(lvServices.Items.Item(intIndex).SubItems(1).Text)
 
             Else
 
@@ -237,12 +236,12 @@ Public Class frmWinBoost
 
     Private Sub btnStop2_Click() Handles btnStop2.Click
 
-        Dim lngIndex As Integer
-        For Each lngIndex In lvServices.SelectedIndices
+        Dim intIndex As Integer
+        For Each intIndex In lvServices.SelectedIndices
 
-            If lvServices.Items.Item(lngIndex).SubItems(2).Text = "Running" Then
+            If lvServices.Items.Item(intIndex).SubItems(2).Text = "Running" Then
 
-                StopService(lvServices.Items.Item(lngIndex).SubItems(1).Text)
+                StopService(lvServices.Items.Item(intIndex).SubItems(1).Text)
 
             Else
 
